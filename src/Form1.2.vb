@@ -7,8 +7,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Declare Function timeGetTime Lib "winmm.dll" () As Long
-    Declare Function timeBeginPeriod Lib "winmm.dll" (ByVal uPeriod As Long) As Long
 
 Private Sub TrackBar1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar1.MouseUp
 

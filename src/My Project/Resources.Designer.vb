@@ -1,0 +1,25 @@
+Namespace My.Resources
+
+    ''' <summary>
+    ''' The project's resources, read from Resources.resx.
+    ''' </summary>
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("Sound_and_Direct_X.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property internet_is_broken_web1() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("internet_is_broken_web1"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
