@@ -1149,7 +1149,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         stopsoundform1()
     End Sub
 
