@@ -1153,8 +1153,24 @@ Partial Public Class Form1
         stopsoundform1()
     End Sub
 
+    ''' <summary>
+    ''' Plays the chosen download in place of the practice loop. ListBox1's selection is cleared with
+    ''' its handler detached, since clearing it raises SelectedIndexChanged.
+    ''' </summary>
     Public Sub ListBox3_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Downloadbox.SelectedIndexChanged
-
+        If Downloadbox.SelectedIndex <> -1 Then
+            TheSound.Stop()
+            TheSound2.Stop()
+            RemoveHandler ListBox1.SelectedIndexChanged, AddressOf ListBox1_SelectedIndexChanged
+            ListBox1.SelectionMode = SelectionMode.None
+            ListBox1.SelectionMode = SelectionMode.One
+            AddHandler ListBox1.SelectedIndexChanged, AddressOf ListBox1_SelectedIndexChanged
+            downloadmusic.Stop()
+            downloadmusic = New Audio("Downloads\" & Downloadbox.Text & ".mp3")
+            downloadmusic.Play()
+            playingdownloads = True
+            stopflag = False
+        End If
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click

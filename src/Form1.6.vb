@@ -26,6 +26,7 @@ Partial Public Class Form1
         oForm = New Form4
         stopflag = True
         CurPos = TrackBar1.Value
+        loaddownloadbounds()
     End Sub
 
     ''' <summary>
