@@ -134,11 +134,12 @@ Public Class PracticeLoopTests
         Using main = WithMontuno2()
             main.RadioButton1.Checked = True
             Assert.True(main.Timer2.Enabled)
+            Dim pictures = Function() String.Concat(New PictureBox() {main.PictureBox3, main.PictureBox4, main.PictureBox5, main.PictureBox6}.
+                                                    Select(Function(picture) If(picture.Visible, "1", "0")))
             Dim shown = Function(position As Integer) As String
                             HoldLoopAt(main, position)
                             Raise(main.Timer2, "OnTick", EventArgs.Empty)
-                            Return String.Concat(New PictureBox() {main.PictureBox3, main.PictureBox4, main.PictureBox5, main.PictureBox6}.
-                                                 Select(Function(picture) If(picture.Visible, "1", "0")))
+                            Return pictures()
                         End Function
             Assert.Equal("1000", shown(35365))
             Assert.Equal("0001", shown(353652))
@@ -147,8 +148,7 @@ Public Class PracticeLoopTests
             Assert.Equal("0101", shown(106000))
             main.RadioButton3.Checked = True
             Assert.False(main.Timer2.Enabled)
-            Assert.Equal("0110", String.Concat(New PictureBox() {main.PictureBox3, main.PictureBox4, main.PictureBox5, main.PictureBox6}.
-                                               Select(Function(picture) If(picture.Visible, "1", "0"))))
+            Assert.Equal("0110", pictures())
         End Using
     End Sub
 
