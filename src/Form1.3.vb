@@ -1051,8 +1051,9 @@ Partial Public Class Form1
                         ' it is not zero, percent2 reduces to posit / mbytes * 100. Example: posit
                         ' 300000 with mbytes 400000 gives 75. If finaldivide is 0, timeinpractice
                         ' is 0 and 0 / 0 gives NaN, which is shown in Label5 and rated Bad. mbytes
-                        ' here is whatever an earlier branch or an earlier click left in it,
-                        ' because nothing on this path assigns it.
+                        ' is set back to the practice loop's length, 707304 bytes as when Montuno 2
+                        ' is chosen, because the other indexes leave their targets in it.
+                        mbytes = 707304
                         timeinpractice = ((posit * finaldivide) / mbytes)
                         ' timeinpractice and percent2 are Singles. posit * finaldivide is
                         ' evaluated as a Long first, so large posit and song values multiply

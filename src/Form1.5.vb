@@ -17,14 +17,15 @@ Partial Public Class Form1
         Directory = path & "\Help\Help.chm"
 
 
-        ' Label16 doubles as a status flag and is reset first, so only an exception below blocks
-        ' the launch.
+        ' Label16 doubles as a status flag and is reset first, so only a missing file or an
+        ' exception below blocks the launch.
         Label16.Text = "noproblem"
         Try
             If File.Exists(Directory) Then
 
 
             Else
+                Label16.Text = "problem"
             End If
 
         Catch ex As Exception

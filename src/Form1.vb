@@ -651,26 +651,26 @@ Partial Public Class Form1
     ''' instance. The native counter counts milliseconds since Windows started in 32 bits and wraps
     ''' after 2^32 ms, about 49.7 days.
     ''' </summary>
-    Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Declare Function timeGetTime Lib "winmm.dll" () As Integer
     ''' <summary>
     ''' The timer resolution set here applies to the whole system and stays in force while any
     ''' program holds it. Each call must be paired with a timeEndPeriod call passing the same
     ''' period. While it holds, Sleep and timeGetTime become more precise.
     ''' </summary>
-    Declare Function timeBeginPeriod Lib "winmm.dll" (ByVal uPeriod As Long) As Long
+    Declare Function timeBeginPeriod Lib "winmm.dll" (ByVal uPeriod As Integer) As Integer
     ''' <summary>
     ''' Undoes one matching timeBeginPeriod call. uPeriod must equal the value passed there.
     ''' </summary>
-    Declare Function timeEndPeriod Lib "winmm.dll" (ByVal uPeriod As Long) As Long
+    Declare Function timeEndPeriod Lib "winmm.dll" (ByVal uPeriod As Integer) As Integer
     ''' <summary>
     ''' Blocks the calling thread for at least the given milliseconds, rounded up to the current
     ''' system timer resolution. If called on the UI thread, no messages, timer ticks or repaints
     ''' are handled during the wait.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32" (ByVal uDuration As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal uDuration As Integer)
     ''' <summary>
     ''' In VB.NET one As clause types every name in the list, so StartTime and NextFrameTime are
-    ''' both Long (64-bit), the same type declared for timeGetTime.
+    ''' both Long (64-bit), wide enough for the 32-bit count that timeGetTime returns.
     ''' </summary>
     Dim StartTime, NextFrameTime As Long
     Dim song As Integer

@@ -10,6 +10,9 @@ Public Class web
     End Sub
 
     Private Sub web_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' The designer's 915×560 maximum would hold the form below the screen size that
+        ' Resize_Form scales to, so it is lifted first.
+        Me.MaximumSize = Size.Empty
         Me.Width = Screen.PrimaryScreen.Bounds.Width
         Me.Height = Screen.PrimaryScreen.Bounds.Height
         ' Resize_Form reads Me.Width and Me.Height, so the size must be set before that call.

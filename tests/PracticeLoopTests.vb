@@ -69,6 +69,17 @@ Public Class PracticeLoopTests
                 Assert.True(main.Timer3.Enabled, where)
             End Using
         Next
+        ' The practice loop is scored against its own length after another table's click.
+        Using main = WithMontuno2()
+            main.ListBox4.SelectedIndex = 2
+            HoldLoopAt(main, 20000)
+            main.Button5.PerformClick()
+            main.ListBox4.SelectedIndex = 0
+            HoldLoopAt(main, 650000)
+            main.Button5.PerformClick()
+            Assert.True(Math.Abs(CDbl(main.Label5.Text) - 91.9) < 0.01, main.Label5.Text)
+            Assert.Equal("Bad", main.Label4.Text)
+        End Using
     End Sub
 
     <Fact>

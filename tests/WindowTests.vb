@@ -31,6 +31,20 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub HelpWithoutItsFileStartsNoViewer()
+        Dim start = Environment.CurrentDirectory
+        Using main = OpenForm1()
+            Environment.CurrentDirectory = IO.Path.GetTempPath()
+            Try
+                main.MenuItem6.PerformClick()
+            Finally
+                Environment.CurrentDirectory = start
+            End Try
+            Assert.Equal("problem", main.Label16.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Timer4ClosesTheSplashAndRevealsForm1()
         Dim splash = Forms.SplashScreen2
         splash.Show()
