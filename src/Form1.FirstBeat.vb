@@ -18,11 +18,11 @@ Partial Public Class Form1
         ' and playingdownloads is False, the label keeps its old text but shows this color.
         Label4.ForeColor = Color.Aquamarine
         Dim posit As Integer
-        ' gardothat through gt82 are the bounds for SelectedIndex 3. They strictly increase, so
+        ' gt1 through gt82 are the bounds for SelectedIndex 3. They strictly increase, so
         ' the strict comparisons below place a position in at most one bracket. The brackets are
         ' separate Ifs rather than ElseIf, so their order would matter only if bounds overlapped.
         ' A bracket's count is mostly the gap to the next bound: 959669 - 515293 = 444376.
-        Dim gardothat As Integer = 515293
+        Dim gt1 As Integer = 515293
         Dim gt2 As Integer = 959669
         Dim gt3 As Integer = 1401223
         Dim gt4 As Integer = 1848775
@@ -104,15 +104,15 @@ Partial Public Class Form1
         Dim gt80 As Integer = 34997033
         Dim gt81 As Integer = 35423085
         Dim gt82 As Integer = 35864110
-        ' flagfor48 is local, so it starts at 0 on every click. The SelectedIndex 2 and 3 branches
+        ' scoredflag is local, so it starts at 0 on every click. The SelectedIndex 2 and 3 branches
         ' always set it to 1. That is the only thing that stops the percent2 path in the Else at
         ' the SelectedIndex = 1 test from scoring the same click a second time and overwriting the
         ' labels.
-        Dim flagfor48 As Integer
+        Dim scoredflag As Integer
         Dim freq As Integer
         Dim count As Integer
         Dim distance As Single
-        Dim mp3 As Single
+        Dim score As Single
         Dim timeperbyte As Single
         ' ss1 through ss65 are the bounds for SelectedIndex 2. They strictly increase, so at most
         ' one bracket below matches. Each bracket's target is its lower bound, and its count is
@@ -196,7 +196,7 @@ Partial Public Class Form1
         Dim pastend As Boolean
 
         ' When no song is chosen, only the message is shown and the DirectSound scoring is
-        ' skipped. messagebox1 = True keeps Timer3 off at the end. The downloads pass at 950 sits
+        ' skipped. messagebox1 = True keeps Timer3 off at the end. The downloads pass further down sits
         ' outside this If, so it still runs when playingdownloads is True.
         If stopflag = True Then
             MessageBox.Show("You need to select a song", "Salsa Timing Gone Wild")
@@ -223,20 +223,20 @@ Partial Public Class Form1
                     ' mbytes is not a local, so the target assigned here outlives this click. A
                     ' later click that matches no bracket still sees it.
                     mbytes = 338001
-                    mp3 = 100 - ((posit * 100) / mbytes)
+                    score = 100 - ((posit * 100) / mbytes)
                     ' Folding here makes a click near position 0 and a click near 338001 score
                     ' alike. Without it, a click just before the target would score near 0.
-                    If mp3 < 50 Then
+                    If score < 50 Then
 
-                        mp3 = 100 - mp3
+                        score = 100 - score
 
                     End If
                     ' The Single is converted to text implicitly, using the current culture. A
                     ' comma can therefore appear as the decimal separator, and the full Single
                     ' precision is shown, for example 92.0225.
-                    Label5.Text = mp3
+                    Label5.Text = score
                     ' Strictly greater than 90: a score of exactly 90 rates Bad.
-                    If mp3 > 90 Then
+                    If score > 90 Then
 
                         Label4.Text = "Good"
                         Label4.ForeColor = Color.Aquamarine
@@ -512,28 +512,28 @@ Partial Public Class Form1
                     ' The score is the percentage of count not yet travelled from the target: 0
                     ' distance gives 100 and a full count gives 0. The fold below turns the lower
                     ' half into a mirror of the upper half.
-                    mp3 = 100 - (CSng(distance / count) * 100)
+                    score = 100 - (CSng(distance / count) * 100)
                     ' Folding makes the score depend on the distance to the nearer end of the
                     ' bracket. A click just before the next target scores as high as a click just
                     ' after this one. Example, bracket ss1..ss2 (target 406025, count 428129):
-                    ' posit 800000 gives distance 393975, which is 92.02 percent of count. mp3 is
+                    ' posit 800000 gives distance 393975, which is 92.02 percent of count. score is
                     ' then 7.98, which folds to 92.02: Good. Posit 620000 gives distance 213975,
-                    ' or 49.98 percent. mp3 is 50.02, which is not folded: Bad. The lowest score
+                    ' or 49.98 percent. score is 50.02, which is not folded: Bad. The lowest score
                     ' sits at the middle of the bracket.
-                    If mp3 < 50 Then
-                        mp3 = 100 - mp3
+                    If score < 50 Then
+                        score = 100 - score
                     End If
-                    ' The two steps add up to mp3 = 200 - mp3, mirroring any value above 100 back
-                    ' below it. Since distance is never negative, mp3 can exceed 100 only after
-                    ' the fold at 461 acts on a negative value, that is, when distance is larger
-                    ' than count. Example: distance 1.2 * count gives mp3 -20. The fold makes that
-                    ' 120, and this block makes it 80.
-                    If mp3 > 100 Then
-                        mp3 = 100 - mp3
-                        mp3 = 100 + mp3
+                    ' The two steps add up to score = 200 - score, mirroring any value above 100
+                    ' back below it. Since distance is never negative, score can exceed 100 only
+                    ' after the fold above acts on a negative value, that is, when distance is
+                    ' larger than count. Example: distance 1.2 * count gives score -20. The fold
+                    ' makes that 120, and this block makes it 80.
+                    If score > 100 Then
+                        score = 100 - score
+                        score = 100 + score
                     End If
-                    Label5.Text = mp3
-                    If mp3 > 90 Then
+                    Label5.Text = score
+                    If score > 90 Then
                         Label4.Text = "Good"
                         Label4.ForeColor = Color.Aquamarine
                     Else
@@ -541,21 +541,21 @@ Partial Public Class Form1
                         Label4.ForeColor = Color.Tomato
                     End If
                 End If
-                ' Set after both sub-branches of index 2, so the percent2 path under the Else at
-                ' 922 never rescores an index 2 click.
-                flagfor48 = 1
+                ' Set after both sub-branches of index 2, so the percent2 path under index 1's
+                ' Else never rescores an index 2 click.
+                scoredflag = 1
             End If
             ' This is a separate If, not an ElseIf. SelectedIndex cannot be 2 and 3 at once, so at
             ' most one of these two blocks runs per click.
             If ListBox4.SelectedIndex = 3 Then
                 ' posit is an Integer, so this test holds for posit up to 515292. The Else
-                ' branch's first bracket starts above gardothat (515293).
+                ' branch's first bracket starts above gt1 (515293).
                 If posit < 515292.9876 Then
-                    ' Set before scoring, so the percent2 path at 922 is skipped for this
-                    ' sub-branch as well as for the bracket sub-branch.
-                    flagfor48 = 1
+                    ' Set before scoring, so the percent2 path under index 1's Else is skipped for
+                    ' this sub-branch as well as for the bracket sub-branch.
+                    scoredflag = 1
                     mbytes = 515293
-                    ' This branch keeps its score in distance, not mp3. The score is |100 - posit
+                    ' This branch keeps its result in distance, not score. The result is |100 - posit
                     ' * 100 / 515293|, folded below 50. Example: posit 500000 is 97.03 percent of
                     ' 515293. The difference 2.97 folds to 97.03: Good. Posit 100000 is 19.41
                     ' percent, giving 80.59, which is not folded: Bad. Label5 and the Good/Bad
@@ -567,11 +567,11 @@ Partial Public Class Form1
 
                     End If
 
-                    If mp3 > 100 Then
-                        mp3 = 100 - mp3
-                        mp3 = 100 + mp3
+                    If score > 100 Then
+                        score = 100 - score
+                        score = 100 + score
                     End If
-                    ' In this sub-branch, Label5 receives the folded distance, not mp3.
+                    ' In this sub-branch, Label5 receives the folded distance, not score.
                     Label5.Text = distance
                     If distance > 90 Then
 
@@ -585,7 +585,7 @@ Partial Public Class Form1
                     ' The target is the lower bound and the count is the width to gt2: 959669 -
                     ' 515293 = 444376. The next bracket follows the same rule: 1401223 - 959669 =
                     ' 441554.
-                    If posit > gardothat And posit < gt2 Then
+                    If posit > gt1 And posit < gt2 Then
                         mbytes = 515293
                         count = 444376
                     End If
@@ -920,16 +920,16 @@ Partial Public Class Form1
 
                     ' Example in the gt2..gt3 bracket (target 959669, count 441554): posit 1000000
                     ' gives distance 40331, or 9.13 percent. The score is 90.87: Good.
-                    mp3 = 100 - (CSng(distance / count) * 100)
-                    If mp3 < 50 Then
-                        mp3 = 100 - mp3
+                    score = 100 - (CSng(distance / count) * 100)
+                    If score < 50 Then
+                        score = 100 - score
                     End If
-                    If mp3 > 100 Then
-                        mp3 = 100 - mp3
-                        mp3 = 100 + mp3
+                    If score > 100 Then
+                        score = 100 - score
+                        score = 100 + score
                     End If
-                    Label5.Text = mp3
-                    If mp3 > 90 Then
+                    Label5.Text = score
+                    If score > 90 Then
 
                         Label4.Text = "Good"
                         Label4.ForeColor = Color.Aquamarine
@@ -938,14 +938,14 @@ Partial Public Class Form1
                         Label4.Text = "Bad"
                         Label4.ForeColor = Color.Tomato
                     End If
-                    ' Set only in the bracket sub-branch here; the first sub-branch sets it at
-                    ' 481.
-                    flagfor48 = 1
+                    ' Set only in the bracket sub-branch here; the first sub-branch sets it
+                    ' before scoring.
+                    scoredflag = 1
                 End If
             End If
 
             ' For index 1, posit is checked against a first-segment rule, then against the
-            ' contiguous brackets, then scored with the fixed divisor only when flagfor48 is still
+            ' contiguous brackets, then scored with the fixed divisor only when scoredflag is still
             ' 0.
             If ListBox4.SelectedIndex = 1 Then
                 ' This target remains in effect only when posit lies above the last bracket bound,
@@ -957,10 +957,10 @@ Partial Public Class Form1
                 ' posit is an Integer, so this first segment covers posit up to 746612. The target
                 ' and the threshold of 95 differ from the bracket rule below.
                 If posit < 746612.6101 Then
-                    ' Setting flagfor48 here stops the fixed-divisor scoring at 905 from
+                    ' Setting scoredflag here stops the fixed-divisor scoring below from
                     ' overwriting the result just written. Without it, posit below 746612.6101
                     ' would be scored a second time against the default target 3924632.
-                    flagfor48 = 1
+                    scoredflag = 1
                     mbytes = 496246
                     distance = Math.Abs(100 - ((posit * 100) / mbytes))
                     ' Example with target 496246: posit 520000 is 104.787 percent of it. The
@@ -986,7 +986,7 @@ Partial Public Class Form1
                 End If
 
                 ' Each bracket sets song together with its target. song outlives this click and
-                ' feeds finaldivide at 181 on the next one. The brackets are contiguous: each
+                ' feeds finaldivide on the next one. The brackets are contiguous: each
                 ' upper bound is the next bracket's lower bound.
                 If posit > 746662.6934 And posit < 1247445.543 Then
                     song = 5652
@@ -1019,11 +1019,11 @@ Partial Public Class Form1
                 ' gives distance 242786, or 49.49 percent, a score of 50.51: Bad. Because nothing
                 ' folds, a click just before the next target scores low here, unlike in the
                 ' indexes 2 and 3 brackets.
-                If flagfor48 <> 1 Then
+                If scoredflag <> 1 Then
                     distance = Math.Abs(posit - mbytes)
-                    mp3 = 100 - (distance / 490579.0) * 100
-                    Label5.Text = mp3
-                    If mp3 > 95 Then
+                    score = 100 - (distance / 490579.0) * 100
+                    Label5.Text = score
+                    If score > 95 Then
 
                         Label4.Text = "Good"
                         Label4.ForeColor = Color.Aquamarine
@@ -1033,14 +1033,14 @@ Partial Public Class Form1
                         Label4.ForeColor = Color.Tomato
                     End If
                 End If
-                flagfor48 = 0
+                scoredflag = 0
 
             Else
                 ' This Else pairs with "If ListBox4.SelectedIndex = 1", so it is reached for every
-                ' other index. Indexes 2 and 3 have already set flagfor48 to 1, so this path
+                ' other index. Indexes 2 and 3 have already set scoredflag to 1, so this path
                 ' scores only when the index is neither 1, 2 nor 3, for example 0, or -1 when
                 ' nothing is selected.
-                If flagfor48 <> 1 Then
+                If scoredflag <> 1 Then
                     ' When test is 1, nothing is scored on this path and Label4 and Label5 keep
                     ' the text from the previous click.
                     If test = 1 Then
@@ -1059,14 +1059,14 @@ Partial Public Class Form1
                         ' evaluated as a Long first, so large posit and song values multiply
                         ' without Integer overflow before the division.
                         percent2 = timeinpractice / finaldivide * 100
-                        mp3 = percent2
+                        score = percent2
 
-                        ' The test reads mp3 but writes percent2. The two hold the same value at
+                        ' The test reads score but writes percent2. The two hold the same value at
                         ' this point, so 30 becomes 70. Values of 50 and above pass through
                         ' unchanged. This path has no mirroring of values above 100, so posit
                         ' beyond mbytes shows a percentage over 100 and rates Good.
-                        If mp3 < 50 Then
-                            percent2 = 100 - mp3
+                        If score < 50 Then
+                            percent2 = 100 - score
                         End If
                         Label5.Text = percent2
                         ' This path needs more than 95 for Good, while the bracket paths for
@@ -1088,12 +1088,12 @@ Partial Public Class Form1
         End If
         ' This pass is independent of stopflag and of ListBox4. Its label writes come after the
         ' DirectSound pass, so they replace that pass's result. Each song name must match exactly.
-        ' Any other text leaves newbf at its value from 170, and mbytes and count get no new value
-        ' from this pass.
+        ' Any other text leaves newbf at its value from the top, and mbytes and count get no new
+        ' value from this pass.
         If playingdownloads = True Then
             If Downloadbox.Text = "Mi Gente" Then
 
-                ' Same multiplier as at 170. newbf is recomputed here so that the Mi Gente
+                ' Same multiplier as at the top. newbf is recomputed here so that the Mi Gente
                 ' brackets do not depend on that earlier line.
                 newbf = bfold * 24.003233 * 1000
 
@@ -1568,9 +1568,9 @@ Partial Public Class Form1
                     mbytes = 5433646
                     count = 44863
                 End If
-                ' Beyond the last bound, the click is rated Bad with no percentage (see 3318).
-                ' mbytes takes the click's own position rounded by CInt, which uses banker's
-                ' rounding at exactly .5.
+                ' Beyond the last bound, the click is rated Bad with no percentage (see the end of
+                ' this pass). mbytes takes the click's own position rounded by CInt, which uses
+                ' banker's rounding at exactly .5.
                 If newbf > G119 Then
                     mbytes = CInt(newbf)
                     count = 1
@@ -3509,20 +3509,20 @@ Partial Public Class Form1
                 ' Here distance is a Single and count an Integer, so the quotient is a Single.
                 ' CSng does not change it. A count of 1, as set in the past-the-end branches, is
                 ' never divided by, because pastend skips this block.
-                mp3 = 100 - (CSng(distance / count) * 100)
-                If mp3 < 50 Then
-                    mp3 = 100 - mp3
+                score = 100 - (CSng(distance / count) * 100)
+                If score < 50 Then
+                    score = 100 - score
                 End If
-                ' The net effect is 200 - mp3, reachable only when the distance from the target
+                ' The net effect is 200 - score, reachable only when the distance from the target
                 ' exceeds count. Example: distance 1.2 * count gives -20, the fold makes it 120,
                 ' and this block makes it 80.
-                If mp3 > 100 Then
-                    mp3 = 100 - mp3
-                    mp3 = 100 + mp3
+                If score > 100 Then
+                    score = 100 - score
+                    score = 100 + score
                 End If
-                Label5.Text = mp3
+                Label5.Text = score
                 ' Strictly greater than 90: a score of exactly 90 rates Bad.
-                If mp3 > 90 Then
+                If score > 90 Then
                     Label4.Text = "Good"
                     Label4.ForeColor = Color.Aquamarine
                 Else

@@ -1149,7 +1149,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         stopsoundform1()
     End Sub
 
@@ -1157,7 +1157,7 @@ Partial Public Class Form1
     ''' Plays the chosen download in place of the practice loop. ListBox1's selection is cleared with
     ''' its handler detached, since clearing it raises SelectedIndexChanged.
     ''' </summary>
-    Public Sub ListBox3_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Downloadbox.SelectedIndexChanged
+    Public Sub Downloadbox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Downloadbox.SelectedIndexChanged
         If Downloadbox.SelectedIndex <> -1 Then
             TheSound.Stop()
             TheSound2.Stop()

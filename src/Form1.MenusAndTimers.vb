@@ -94,7 +94,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub RadioButton2_CheckedChanged_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     RadioButton2.CheckedChanged
         ' Playback starts only when RadioButton3 is off and stopflag is False.
         If RadioButton3.Checked = False And stopflag = False Then

@@ -81,7 +81,7 @@ Private Sub TrackBar1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.
     Public Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
 
         iselected4 = ListBox4.SelectedIndex
-        iselecteddonwloads = Downloadbox.SelectedIndex
+        iselecteddownloads = Downloadbox.SelectedIndex
 
 
         If iselected4 <> -1 Then
@@ -92,7 +92,7 @@ Private Sub TrackBar1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.
             ListBox4.SelectionMode = SelectionMode.One
         End If
 
-        If iselecteddonwloads <> -1 Then
+        If iselecteddownloads <> -1 Then
             Downloadbox.SelectionMode = SelectionMode.None
             Downloadbox.SelectionMode = SelectionMode.One
         End If

@@ -13,7 +13,7 @@ Partial Public Class Form1
     Private pro As System.Diagnostics.Process
     Private sizefont As Single
     Private lb4size As Single
-    Private iselecteddonwloads As Integer
+    Private iselecteddownloads As Integer
     Private webf As web
     ''' <summary>
     ''' Text written through a StreamWriter is buffered and reaches the file only after Flush, Close
