@@ -185,7 +185,7 @@ Partial Public Class Form1
         ' PlayPosition is the DirectSound play cursor as a byte offset into the buffer. It is read
         ' once so that every comparison below uses the same value. The read happens before the
         ' stopflag check, so it is taken even when no song is selected.
-        posit = CType(TheSound, Microsoft.DirectX.DirectSound.Buffer).PlayPosition
+        posit = TheSound.PlayPosition
         bfold = downloadmusic.CurrentPosition
         ' bfold and newbf are not locals, so their values outlive this click. Every downloads
         ' branch below recomputes newbf with its own multiplier. This value therefore stands only
@@ -204,7 +204,7 @@ Partial Public Class Form1
         Else
             ' Frequency is the buffer's playback rate in samples per second. Integer division with
             ' / gives a Double in VB, so 1 / 44100 is about 2.2676E-05 rather than 0.
-            freq = CType(TheSound, Microsoft.DirectX.DirectSound.Buffer).Frequency
+            freq = TheSound.Frequency
             timeperbyte = 1 / freq
             Dim finaldivide As Long
             ' song is read here before the SelectedIndex = 1 brackets below assign it, so
@@ -512,7 +512,7 @@ Partial Public Class Form1
                     ' The score is the percentage of count not yet travelled from the target: 0
                     ' distance gives 100 and a full count gives 0. The fold below turns the lower
                     ' half into a mirror of the upper half.
-                    score = 100 - (CSng(distance / count) * 100)
+                    score = 100 - (distance / count * 100)
                     ' Folding makes the score depend on the distance to the nearer end of the
                     ' bracket. A click just before the next target scores as high as a click just
                     ' after this one. Example, bracket ss1..ss2 (target 406025, count 428129):
@@ -920,7 +920,7 @@ Partial Public Class Form1
 
                     ' Example in the gt2..gt3 bracket (target 959669, count 441554): posit 1000000
                     ' gives distance 40331, or 9.13 percent. The score is 90.87: Good.
-                    score = 100 - (CSng(distance / count) * 100)
+                    score = 100 - (distance / count * 100)
                     If score < 50 Then
                         score = 100 - score
                     End If
@@ -3506,10 +3506,10 @@ Partial Public Class Form1
                 ' distance 2592, or 5.55 percent. The score is 94.45: Good.
                 distance = Math.Abs(newbf - mbytes)
 
-                ' Here distance is a Single and count an Integer, so the quotient is a Single.
-                ' CSng does not change it. A count of 1, as set in the past-the-end branches, is
-                ' never divided by, because pastend skips this block.
-                score = 100 - (CSng(distance / count) * 100)
+                ' Here distance is a Single and count an Integer, so the quotient is a Single. A
+                ' count of 1, as set in the past-the-end branches, is never divided by, because
+                ' pastend skips this block.
+                score = 100 - (distance / count * 100)
                 If score < 50 Then
                     score = 100 - score
                 End If

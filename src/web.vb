@@ -60,51 +60,51 @@ Public Class web
                         ' VB "/" divides in floating point, and the result is rounded back to an
                         ' integer. The design position is kept as a fraction of the 1280×800
                         ' layout, so a Left of 198 at a width of 1920 becomes 297.
-                        .Controls(i).Left = (.Controls(i).Left / CLng(1280)) * Me.Width
-                        .Controls(i).Top = (.Controls(i).Top / CLng(800)) * Me.Height
-                        .Controls(i).Width = (.Controls(i).Width / CLng(1280)) * Me.Width
+                        .Controls(i).Left = (.Controls(i).Left / 1280) * Me.Width
+                        .Controls(i).Top = (.Controls(i).Top / 800) * Me.Height
+                        .Controls(i).Width = (.Controls(i).Width / 1280) * Me.Width
 
 
                     ElseIf TypeOf .Controls(i) Is ListBox Or TypeOf .Controls(i) Is TrackBar Then
-                        .Controls(i).Left = (.Controls(i).Left / CLng(1280)) * Me.Width
-                        .Controls(i).Top = (.Controls(i).Top / CLng(800)) * Me.Height
-                        .Controls(i).Width = (.Controls(i).Width / CLng(1280)) * Me.Width
+                        .Controls(i).Left = (.Controls(i).Left / 1280) * Me.Width
+                        .Controls(i).Top = (.Controls(i).Top / 800) * Me.Height
+                        .Controls(i).Width = (.Controls(i).Width / 1280) * Me.Width
                         ' These controls end up 10 pixels shorter than the proportional height.
-                        .Controls(i).Height = (.Controls(i).Height / CLng(800)) * Me.Height - 10
+                        .Controls(i).Height = (.Controls(i).Height / 800) * Me.Height - 10
 
                     ElseIf TypeOf .Controls(i) Is System.Windows.Forms.Panel Then 'following code works for panels
-                        .Controls(i).Left = (.Controls(i).Left / CLng(1280)) * Me.Width
-                        .Controls(i).Top = (.Controls(i).Top / CLng(800)) * Me.Height
-                        .Controls(i).Width = (.Controls(i).Width / CLng(1280)) * Me.Width
-                        .Controls(i).Height = (.Controls(i).Height / CLng(800)) * Me.Height
+                        .Controls(i).Left = (.Controls(i).Left / 1280) * Me.Width
+                        .Controls(i).Top = (.Controls(i).Top / 800) * Me.Height
+                        .Controls(i).Width = (.Controls(i).Width / 1280) * Me.Width
+                        .Controls(i).Height = (.Controls(i).Height / 800) * Me.Height
 
                         ' Panels reuse the group box child handler.
                         HandleGroupBoxChildren(i)
 
                     ElseIf TypeOf .Controls(i) Is TabControl Then
-                        .Controls(i).Left = (.Controls(i).Left / CLng(1280)) * Me.Width
-                        .Controls(i).Top = (.Controls(i).Top / CLng(800)) * Me.Height
-                        .Controls(i).Width = (.Controls(i).Width / CLng(1280)) * Me.Width
-                        .Controls(i).Height = (.Controls(i).Height / CLng(800)) * Me.Height
+                        .Controls(i).Left = (.Controls(i).Left / 1280) * Me.Width
+                        .Controls(i).Top = (.Controls(i).Top / 800) * Me.Height
+                        .Controls(i).Width = (.Controls(i).Width / 1280) * Me.Width
+                        .Controls(i).Height = (.Controls(i).Height / 800) * Me.Height
 
                     ElseIf TypeOf .Controls(i) Is System.Windows.Forms.GroupBox Then
-                        .Controls(i).Left = (.Controls(i).Left / CLng(1280)) * Me.Width
-                        .Controls(i).Top = (.Controls(i).Top / CLng(800)) * Me.Height
-                        .Controls(i).Width = (.Controls(i).Width / CLng(1280)) * Me.Width
-                        .Controls(i).Height = (.Controls(i).Height / CLng(800)) * Me.Height
+                        .Controls(i).Left = (.Controls(i).Left / 1280) * Me.Width
+                        .Controls(i).Top = (.Controls(i).Top / 800) * Me.Height
+                        .Controls(i).Width = (.Controls(i).Width / 1280) * Me.Width
+                        .Controls(i).Height = (.Controls(i).Height / 800) * Me.Height
 
                         HandleGroupBoxChildren(i)
 
                     Else ' other controls
-                        .Controls(i).Left = (.Controls(i).Left / CLng(1280)) * Me.Width
-                        .Controls(i).Top = (.Controls(i).Top / CLng(800)) * Me.Height
-                        .Controls(i).Width = (.Controls(i).Width / CLng(1280)) * Me.Width
-                        .Controls(i).Height = (.Controls(i).Height / CLng(800)) * Me.Height
+                        .Controls(i).Left = (.Controls(i).Left / 1280) * Me.Width
+                        .Controls(i).Top = (.Controls(i).Top / 800) * Me.Height
+                        .Controls(i).Width = (.Controls(i).Width / 1280) * Me.Width
+                        .Controls(i).Height = (.Controls(i).Height / 800) * Me.Height
 
                     End If
                     ' Font size scales with form width only, so 48pt at a width of 1920 becomes
                     ' 72pt.
-                    .Controls(i).Font = New Font(.Controls(i).Font.Name, (.Controls(i).Font.Size / CLng(1280)) * Me.Width)
+                    .Controls(i).Font = New Font(.Controls(i).Font.Name, (.Controls(i).Font.Size / 1280) * Me.Width)
 
                 Next i
             End With
@@ -120,25 +120,25 @@ Public Class web
 
             For Each subcontrols As Control In .Controls(i_i).Controls
                 If TypeOf (subcontrols) Is GroupBox Then
-                    subcontrols.Left = (subcontrols.Left / CLng(1280)) * Me.Width
-                    subcontrols.Top = (subcontrols.Top / CLng(800)) * Me.Height
-                    subcontrols.Width = (subcontrols.Width / CLng(1280)) * Me.Width
-                    subcontrols.Height = (subcontrols.Height / CLng(800)) * Me.Height
+                    subcontrols.Left = (subcontrols.Left / 1280) * Me.Width
+                    subcontrols.Top = (subcontrols.Top / 800) * Me.Height
+                    subcontrols.Width = (subcontrols.Width / 1280) * Me.Width
+                    subcontrols.Height = (subcontrols.Height / 800) * Me.Height
 
-                    subcontrols.Font = New Font(subcontrols.Font.Name, (subcontrols.Font.Size / CLng(1280)) * Me.Width)
+                    subcontrols.Font = New Font(subcontrols.Font.Name, (subcontrols.Font.Size / 1280) * Me.Width)
 
                     For Each subcontrol As Control In subcontrols.Controls
-                        subcontrol.Left = (subcontrol.Left / CLng(1280)) * Me.Width
-                        subcontrol.Top = (subcontrol.Top / CLng(800)) * Me.Height
-                        subcontrol.Width = (subcontrol.Width / CLng(1280)) * Me.Width
+                        subcontrol.Left = (subcontrol.Left / 1280) * Me.Width
+                        subcontrol.Top = (subcontrol.Top / 800) * Me.Height
+                        subcontrol.Width = (subcontrol.Width / 1280) * Me.Width
 
                         ' This name comparison is case-sensitive. Only this list box gets 20
                         ' pixels less height and keeps its unscaled font.
                         If TypeOf (subcontrol) Is ListBox And subcontrol.Name = "Listbox2" Then
-                            subcontrol.Height = (subcontrol.Height / CLng(800)) * Me.Height - 20
+                            subcontrol.Height = (subcontrol.Height / 800) * Me.Height - 20
                         Else
-                            subcontrol.Height = (subcontrol.Height / CLng(800)) * Me.Height
-                            subcontrol.Font = New Font(subcontrol.Font.Name, (subcontrol.Font.Size / CLng(1280)) * Me.Width)
+                            subcontrol.Height = (subcontrol.Height / 800) * Me.Height
+                            subcontrol.Font = New Font(subcontrol.Font.Name, (subcontrol.Font.Size / 1280) * Me.Width)
                         End If
 
                         If TypeOf (subcontrol) Is PictureBox Then
@@ -146,20 +146,20 @@ Public Class web
                         End If
                     Next
                 Else 'all other subconrols
-                    subcontrols.Left = (subcontrols.Left / CLng(1280)) * Me.Width
-                    subcontrols.Top = (subcontrols.Top / CLng(800)) * Me.Height
-                    subcontrols.Width = (subcontrols.Width / CLng(1280)) * Me.Width
+                    subcontrols.Left = (subcontrols.Left / 1280) * Me.Width
+                    subcontrols.Top = (subcontrols.Top / 800) * Me.Height
+                    subcontrols.Width = (subcontrols.Width / 1280) * Me.Width
 
                     If TypeOf (subcontrols) Is System.Windows.Forms.ListBox Then
-                        subcontrols.Font = New Font(subcontrols.Font.Name, (subcontrols.Font.Size / CLng(1280)) * Me.Width)
+                        subcontrols.Font = New Font(subcontrols.Font.Name, (subcontrols.Font.Size / 1280) * Me.Width)
                         ' A ListBox inside a panel or group box is not scaled. Its height is set
                         ' to fit every item plus 2 pixels, so 5 items at an ItemHeight of 13 give
                         ' 67.
                         subcontrols.Height = CType(subcontrols, System.Windows.Forms.ListBox).Items.Count() * CType(subcontrols, System.Windows.Forms.ListBox).ItemHeight + 2
                     Else
 
-                        subcontrols.Height = (subcontrols.Height / CLng(800)) * Me.Height
-                        subcontrols.Font = New Font(subcontrols.Font.Name, (subcontrols.Font.Size / CLng(1280)) * Me.Width)
+                        subcontrols.Height = (subcontrols.Height / 800) * Me.Height
+                        subcontrols.Font = New Font(subcontrols.Font.Name, (subcontrols.Font.Size / 1280) * Me.Width)
                     End If
 
                     If TypeOf (subcontrols) Is PictureBox Then
