@@ -139,7 +139,6 @@ Partial Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Freq As Integer
-        Dim Adj As Integer
 
 
         Freq = TheSound.Frequency
@@ -149,10 +148,9 @@ Partial Public Class Form1
         dT = 1 / Freq
 
 
-        Dim curve As Single
         Dim duration As Long
 
-        ' This equals song * 44100 / Freq, truncated to a Long. At 44100 Hz it is song itself. At
+        ' This equals song * 44100 / Freq, rounded to a Long. At 44100 Hz it is song itself. At
         ' 55125 Hz it is 0.8 * song, so a faster rate shortens the period.
         duration = 44100 * dT * song
 
@@ -202,7 +200,6 @@ Partial Public Class Form1
         ' judged at the moment of selection, and the time spent creating the buffer does not shift
         ' the result.
         Dim NP As Integer = TheSound.PlayPosition
-        Dim Dur As Single
         Dim Freq As Integer
 
         ' Timing feedback needs a playing song, and it also needs CheckBox2, which is checked
@@ -304,11 +301,10 @@ Partial Public Class Form1
 
                 ' Duration cancels out here, so dist is simply NP as a percentage of mbytes. For
                 ' example, NP = 30000 with mbytes = 120000 gives 25. In Timer2_Tick curve is a
-                ' Long and is truncated; here it stays a Single.
+                ' Long and is rounded; here it stays a Single.
                 curve = NP * duration / mbytes
                 dist = curve / duration * 100
 
-                Dim test = dist
 
 
                 ' Int of Rnd times 3 plus 1 yields 1, 2 or 3, which picks one of three messages.
@@ -438,7 +434,6 @@ Partial Public Class Form1
                 If CheckBox1.Checked = True And ListBox1.SelectedIndex >= 0 Then
 
                     TheSound2.Frequency = 220.5 * CurPos + 33075
-                    Dim pos1 As Integer = TheSound.PlayPosition
 
                     If ListBox1.SelectedIndex < 4 Then
                         Dim pos As Integer = TheSound.PlayPosition
@@ -594,7 +589,7 @@ Partial Public Class Form1
             duration = 44100 * dT * song
             Dim curve As Long, dist As Single
 
-            ' curve is a Long here, so the fraction is truncated before dist is taken. A dist
+            ' curve is a Long here, so the fraction is rounded away before dist is taken. A dist
             ' exactly on a boundary such as 10, 22 or 47, or 99 and above, matches no range and
             ' leaves the pictures as they were.
             curve = NP * duration / mbytes
@@ -1189,7 +1184,6 @@ Partial Public Class Form1
     Public Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Timer3.Interval = 1
 
-        Dim fontmin As Single = -47 / 1000
 
         counta = counta + 1
         Timer3.Interval = 50

@@ -10,18 +10,16 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
 
-        Dim Directory As String
         ' The path is resolved against the current working directory, so Help\Help.chm must sit
         ' under the start folder.
-        Dim path As String = System.Environment.CurrentDirectory
-        Directory = path & "\Help\Help.chm"
+        Dim helpfile As String = System.Environment.CurrentDirectory & "\Help\Help.chm"
 
 
         ' Label16 doubles as a status flag and is reset first, so only a missing file or an
         ' exception below blocks the launch.
         Label16.Text = "noproblem"
         Try
-            If File.Exists(Directory) Then
+            If File.Exists(helpfile) Then
 
 
             Else
@@ -40,7 +38,7 @@ Partial Public Class Form1
                 pro.Kill()
                 pro.Start()
             Catch
-                pro = System.Diagnostics.Process.Start(Directory)
+                pro = System.Diagnostics.Process.Start(helpfile)
             End Try
             Label16.Text = "noproblem"
 

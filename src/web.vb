@@ -53,7 +53,6 @@ Public Class web
         If Screen.PrimaryScreen.Bounds.Height = 800 And Screen.PrimaryScreen.Bounds.Width = 1280 Then
             'nothing:native resolution
         Else
-            Dim controlName As Control
             With Me
                 For i As Integer = 0 To .Controls.Count - 1
                     If TypeOf .Controls(i) Is ComboBox Then
