@@ -250,259 +250,259 @@ Partial Public Class Form1
                     ' distance / count is therefore the click's fraction of the way from this
                     ' bound to the next.
                     If posit > ss1 And posit < ss2 Then
-                        mbytes = 406025
+                        mbytes = ss1
                         count = 428129
                     End If
                     If posit > ss2 And posit < ss3 Then
-                        mbytes = 834154
+                        mbytes = ss2
                         count = 416900
                     End If
                     If posit > ss3 And posit < ss4 Then
-                        mbytes = 1251054
+                        mbytes = ss3
                         count = 430969
                     End If
                     If posit > ss4 And posit < ss5 Then
-                        mbytes = 1682023
+                        mbytes = ss4
                         count = 405257
                     End If
                     If posit > ss5 And posit < ss6 Then
-                        mbytes = 2087281
+                        mbytes = ss5
                         count = 441421
                     End If
                     If posit > ss6 And posit < ss7 Then
-                        mbytes = 2528702
+                        mbytes = ss6
                         count = 416071
                     End If
                     If posit > ss7 And posit < ss8 Then
-                        mbytes = 2944773
+                        mbytes = ss7
                         count = 432063
                     End If
                     If posit > ss8 And posit < ss9 Then
-                        mbytes = 3376836
+                        mbytes = ss8
                         count = 429134
                     End If
                     If posit > ss9 And posit < ss10 Then
-                        mbytes = 3805971
+                        mbytes = ss9
                         count = 418867
                     End If
                     If posit > ss10 And posit < ss11 Then
-                        mbytes = 4224838
+                        mbytes = ss10
                         count = 424442
                     End If
                     If posit > ss11 And posit < ss12 Then
-                        mbytes = 4649280
+                        mbytes = ss11
                         count = 428441
                     End If
                     If posit > ss12 And posit < ss13 Then
-                        mbytes = 5077721
+                        mbytes = ss12
                         count = 408800
                     End If
                     If posit > ss13 And posit < ss14 Then
-                        mbytes = 5486521
+                        mbytes = ss13
                         count = 431807
                     End If
                     If posit > ss14 And posit < ss15 Then
-                        mbytes = 5918328
+                        mbytes = ss14
                         count = 421369
                     End If
                     If posit > ss15 And posit < ss16 Then
-                        mbytes = 6339697
+                        mbytes = ss15
                         count = 436438
                     End If
                     If posit > ss16 And posit < ss17 Then
-                        mbytes = 6776135
+                        mbytes = ss16
                         count = 418620
                     End If
                     If posit > ss17 And posit < ss18 Then
-                        mbytes = 7194756
+                        mbytes = ss17
                         count = 423060
                     End If
                     If posit > ss18 And posit < ss19 Then
-                        mbytes = 7617816
+                        mbytes = ss18
                         count = 419547
                     End If
                     If posit > ss19 And posit < ss20 Then
-                        mbytes = 8037362
+                        mbytes = ss19
                         count = 422546
                     End If
                     If posit > ss20 And posit < ss21 Then
-                        mbytes = 8459908
+                        mbytes = ss20
                         count = 423119
                     End If
                     If posit > ss21 And posit < ss22 Then
-                        mbytes = 8883027
+                        mbytes = ss21
                         count = 422884
                     End If
                     If posit > ss22 And posit < ss23 Then
-                        mbytes = 9305910
+                        mbytes = ss22
                         count = 420928
                     End If
                     If posit > ss23 And posit < ss24 Then
-                        mbytes = 9726839
+                        mbytes = ss23
                         count = 427191
                     End If
                     If posit > ss24 And posit < ss25 Then
-                        mbytes = 10154030
+                        mbytes = ss24
                         count = 426288
                     End If
                     If posit > ss25 And posit < ss26 Then
-                        mbytes = 10580318
+                        mbytes = ss25
                         count = 417156
                     End If
                     If posit > ss26 And posit < ss27 Then
-                        mbytes = 10997474
+                        mbytes = ss26
                         count = 427423
                     End If
                     If posit > ss27 And posit < ss28 Then
-                        mbytes = 11424898
+                        mbytes = ss27
                         count = 415551
                     End If
                     If posit > ss28 And posit < ss29 Then
-                        mbytes = 11840448
+                        mbytes = ss28
                         count = 427511
                     End If
                     If posit > ss29 And posit < ss30 Then
-                        mbytes = 12267960
+                        mbytes = ss29
                         count = 415374
                     End If
                     If posit > ss30 And posit < ss31 Then
-                        mbytes = 12683334
+                        mbytes = ss30
                         count = 434074
                     End If
                     If posit > ss31 And posit < ss32 Then
-                        mbytes = 13117408
+                        mbytes = ss31
                         count = 419573
                     End If
                     If posit > ss32 And posit < ss33 Then
-                        mbytes = 13536981
+                        mbytes = ss32
                         count = 423278
                     End If
                     If posit > ss33 And posit < ss34 Then
-                        mbytes = 13960259
+                        mbytes = ss33
                         count = 414081
                     End If
                     If posit > ss34 And posit < ss35 Then
-                        mbytes = 14374340
+                        mbytes = ss34
                         count = 435332
                     End If
                     If posit > ss35 And posit < ss36 Then
-                        mbytes = 14809672
+                        mbytes = ss35
                         count = 419961
                     End If
                     If posit > ss36 And posit < ss37 Then
-                        mbytes = 15229633
+                        mbytes = ss36
                         count = 424019
                     End If
                     If posit > ss37 And posit < ss38 Then
-                        mbytes = 15653652
+                        mbytes = ss37
                         count = 426982
                     End If
                     If posit > ss38 And posit < ss39 Then
-                        mbytes = 16080634
+                        mbytes = ss38
                         count = 424839
                     End If
                     If posit > ss39 And posit < ss40 Then
-                        mbytes = 16505473
+                        mbytes = ss39
                         count = 426691
                     End If
                     If posit > ss40 And posit < ss41 Then
-                        mbytes = 16932164
+                        mbytes = ss40
                         count = 421337
                     End If
                     If posit > ss41 And posit < ss42 Then
-                        mbytes = 17353501
+                        mbytes = ss41
                         count = 423666
                     End If
                     If posit > ss42 And posit < ss43 Then
-                        mbytes = 17777167
+                        mbytes = ss42
                         count = 422678
                     End If
                     If posit > ss43 And posit < ss44 Then
-                        mbytes = 18199845
+                        mbytes = ss43
                         count = 420914
                     End If
                     If posit > ss44 And posit < ss45 Then
-                        mbytes = 18620759
+                        mbytes = ss44
                         count = 421478
                     End If
                     If posit > ss45 And posit < ss46 Then
-                        mbytes = 19042237
+                        mbytes = ss45
                         count = 420820
                     End If
                     If posit > ss46 And posit < ss47 Then
-                        mbytes = 19463057
+                        mbytes = ss46
                         count = 431028
                     End If
                     If posit > ss47 And posit < ss48 Then
-                        mbytes = 19894084
+                        mbytes = ss47
                         count = 424442
                     End If
                     If posit > ss48 And posit < ss49 Then
-                        mbytes = 20318526
+                        mbytes = ss48
                         count = 419255
                     End If
                     If posit > ss49 And posit < ss50 Then
-                        mbytes = 20737782
+                        mbytes = ss49
                         count = 425395
                     End If
                     If posit > ss50 And posit < ss51 Then
-                        mbytes = 21163176
+                        mbytes = ss50
                         count = 417703
                     End If
                     If posit > ss51 And posit < ss52 Then
-                        mbytes = 21580880
+                        mbytes = ss51
                         count = 432945
                     End If
                     If posit > ss52 And posit < ss53 Then
-                        mbytes = 22013824
+                        mbytes = ss52
                         count = 417915
                     End If
                     If posit > ss53 And posit < ss54 Then
-                        mbytes = 22431739
+                        mbytes = ss53
                         count = 427573
                     End If
                     If posit > ss54 And posit < ss55 Then
-                        mbytes = 22859312
+                        mbytes = ss54
                         count = 420649
                     End If
                     If posit > ss55 And posit < ss56 Then
-                        mbytes = 23279962
+                        mbytes = ss55
                         count = 427338
                     End If
                     If posit > ss56 And posit < ss57 Then
-                        mbytes = 23707300
+                        mbytes = ss56
                         count = 417868
                     End If
                     If posit > ss57 And posit < ss58 Then
-                        mbytes = 24125167
+                        mbytes = ss57
                         count = 429708
                     End If
                     If posit > ss58 And posit < ss59 Then
-                        mbytes = 24554875
+                        mbytes = ss58
                         count = 420752
                     End If
                     If posit > ss59 And posit < ss60 Then
-                        mbytes = 24975627
+                        mbytes = ss59
                         count = 422795
                     End If
                     If posit > ss60 And posit < ss61 Then
-                        mbytes = 25398423
+                        mbytes = ss60
                         count = 423604
                     End If
                     If posit > ss61 And posit < ss62 Then
-                        mbytes = 25822027
+                        mbytes = ss61
                         count = 431866
                     End If
                     If posit > ss62 And posit < ss63 Then
-                        mbytes = 26253893
+                        mbytes = ss62
                         count = 419620
                     End If
                     If posit > ss63 And posit < ss64 Then
-                        mbytes = 26673513
+                        mbytes = ss63
                         count = 421002
                     End If
                     If posit > ss64 And posit < ss65 Then
-                        mbytes = 27094515
+                        mbytes = ss64
                         count = 498093
                     End If
                     ' posit is an Integer and mbytes is widened for the subtraction. The absolute
@@ -554,7 +554,7 @@ Partial Public Class Form1
                     ' Set before scoring, so the percent2 path under index 1's Else is skipped for
                     ' this sub-branch as well as for the bracket sub-branch.
                     scoredflag = 1
-                    mbytes = 515293
+                    mbytes = gt1
                     ' This branch keeps its result in distance, not score. The result is |100 - posit
                     ' * 100 / 515293|, folded below 50. Example: posit 500000 is 97.03 percent of
                     ' 515293. The difference 2.97 folds to 97.03: Good. Posit 100000 is 19.41
@@ -586,75 +586,75 @@ Partial Public Class Form1
                     ' 515293 = 444376. The next bracket follows the same rule: 1401223 - 959669 =
                     ' 441554.
                     If posit > gt1 And posit < gt2 Then
-                        mbytes = 515293
+                        mbytes = gt1
                         count = 444376
                     End If
                     If posit > gt2 And posit < gt3 Then
-                        mbytes = 959669
+                        mbytes = gt2
                         count = 441554
                     End If
                     If posit > gt3 And posit < gt4 Then
-                        mbytes = 1401223
+                        mbytes = gt3
                         count = 447552
                     End If
                     If posit > gt4 And posit < gt5 Then
-                        mbytes = 1848775
+                        mbytes = gt4
                         count = 407507
                     End If
                     If posit > gt5 And posit < gt6 Then
-                        mbytes = 2256281
+                        mbytes = gt5
                         count = 455137
                     End If
                     If posit > gt6 And posit < gt7 Then
-                        mbytes = 2711418
+                        mbytes = gt6
                         count = 449845
                     End If
                     If posit > gt7 And posit < gt8 Then
-                        mbytes = 3161263
+                        mbytes = gt7
                         count = 425148
                     End If
                     If posit > gt8 And posit < gt9 Then
-                        mbytes = 3586411
+                        mbytes = gt8
                         count = 430440
                     End If
                     If posit > gt9 And posit < gt10 Then
-                        mbytes = 4016851
+                        mbytes = gt9
                         count = 428852
                     End If
                     If posit > gt10 And posit < gt11 Then
-                        mbytes = 4445703
+                        mbytes = gt10
                         count = 426735
                     End If
                     If posit > gt11 And posit < gt12 Then
-                        mbytes = 4872438
+                        mbytes = gt11
                         count = 450021
                     End If
                     If posit > gt12 And posit < gt13 Then
-                        mbytes = 5322460
+                        mbytes = gt12
                         count = 425324
                     End If
                     If posit > gt13 And posit < gt14 Then
-                        mbytes = 5747784
+                        mbytes = gt13
                         count = 441024
                     End If
                     If posit > gt14 And posit < gt15 Then
-                        mbytes = 6188808
+                        mbytes = gt14
                         count = 441024
                     End If
                     If posit > gt15 And posit < gt16 Then
-                        mbytes = 6629833
+                        mbytes = gt15
                         count = 424971
                     End If
                     If posit > gt16 And posit < gt17 Then
-                        mbytes = 7054804
+                        mbytes = gt16
                         count = 435909
                     End If
                     If posit > gt17 And posit < gt18 Then
-                        mbytes = 7490712
+                        mbytes = gt17
                         count = 458252
                     End If
                     If posit > gt18 And posit < gt19 Then
-                        mbytes = 7948964
+                        mbytes = gt18
                         count = 412860
                     End If
                     If posit > gt19 And posit < gt20 Then
@@ -662,127 +662,127 @@ Partial Public Class Form1
                         count = 442965
                     End If
                     If posit > gt20 And posit < gt21 Then
-                        mbytes = 8804789
+                        mbytes = gt20
                         count = 442612
                     End If
                     If posit > gt21 And posit < gt22 Then
-                        mbytes = 9247401
+                        mbytes = gt21
                         count = 430616
                     End If
                     If posit > gt22 And posit < gt23 Then
-                        mbytes = 9678017
+                        mbytes = gt22
                         count = 439437
                     End If
                     If posit > gt23 And posit < gt24 Then
-                        mbytes = 10117454
+                        mbytes = gt23
                         count = 500651
                     End If
                     If posit > gt24 And posit < gt25 Then
-                        mbytes = 10618105
+                        mbytes = gt24
                         count = 381222
                     End If
                     If posit > gt25 And posit < gt26 Then
-                        mbytes = 10999327
+                        mbytes = gt25
                         count = 432380
                     End If
                     If posit > gt26 And posit < gt27 Then
-                        mbytes = 11431707
+                        mbytes = gt26
                         count = 437320
                     End If
                     If posit > gt27 And posit < gt28 Then
-                        mbytes = 11869027
+                        mbytes = gt27
                         count = 435732
                     End If
                     If posit > gt28 And posit < gt29 Then
-                        mbytes = 12304759
+                        mbytes = gt28
                         count = 425500
                     End If
                     If posit > gt29 And posit < gt30 Then
-                        mbytes = 12730259
+                        mbytes = gt29
                         count = 439084
                     End If
                     If posit > gt30 And posit < gt31 Then
-                        mbytes = 13169343
+                        mbytes = gt30
                         count = 444376
                     End If
                     If posit > gt31 And posit < gt32 Then
-                        mbytes = 13613720
+                        mbytes = gt31
                         count = 432231
                     End If
                     If posit > gt32 And posit < gt33 Then
-                        mbytes = 14045951
+                        mbytes = gt32
                         count = 433765
                     End If
                     If posit > gt33 And posit < gt34 Then
-                        mbytes = 14479715
+                        mbytes = gt33
                         count = 458842
                     End If
                     If posit > gt34 And posit < gt35 Then
-                        mbytes = 14938557
+                        mbytes = gt34
                         count = 424971
                     End If
                     If posit > gt35 And posit < gt36 Then
-                        mbytes = 15363528
+                        mbytes = gt35
                         count = 429029
                     End If
                     If posit > gt36 And posit < gt37 Then
-                        mbytes = 15792557
+                        mbytes = gt36
                         count = 432028
                     End If
                     If posit > gt37 And posit < gt38 Then
-                        mbytes = 16224585
+                        mbytes = gt37
                         count = 437320
                     End If
                     If posit > gt38 And posit < gt39 Then
-                        mbytes = 16661904
+                        mbytes = gt38
                         count = 435909
                     End If
                     If posit > gt39 And posit < gt40 Then
-                        mbytes = 17097813
+                        mbytes = gt39
                         count = 435909
                     End If
                     If posit > gt40 And posit < gt41 Then
-                        mbytes = 17533722
+                        mbytes = gt40
                         count = 437320
                     End If
                     If posit > gt41 And posit < gt42 Then
-                        mbytes = 17971041
+                        mbytes = gt41
                         count = 447113
                     End If
                     If posit > gt42 And posit < gt43 Then
-                        mbytes = 18418154
+                        mbytes = gt42
                         count = 424175
                     End If
                     If posit > gt43 And posit < gt44 Then
-                        mbytes = 18842329
+                        mbytes = gt43
                         count = 449845
                     End If
                     If posit > gt44 And posit < gt45 Then
-                        mbytes = 19292174
+                        mbytes = gt44
                         count = 427374
                     End If
                     If posit > gt45 And posit < gt46 Then
-                        mbytes = 19719548
+                        mbytes = gt45
                         count = 440739
                     End If
                     If posit > gt46 And posit < gt47 Then
-                        mbytes = 20160287
+                        mbytes = gt46
                         count = 442965
                     End If
                     If posit > gt47 And posit < gt48 Then
-                        mbytes = 20603252
+                        mbytes = gt47
                         count = 437496
                     End If
                     If posit > gt48 And posit < gt49 Then
-                        mbytes = 21040748
+                        mbytes = gt48
                         count = 426559
                     End If
                     If posit > gt49 And posit < gt50 Then
-                        mbytes = 21467307
+                        mbytes = gt49
                         count = 450021
                     End If
                     If posit > gt50 And posit < gt51 Then
-                        mbytes = 21917328
+                        mbytes = gt50
                         count = 428676
                     End If
                     If posit > gt51 And posit < gt52 Then
@@ -790,35 +790,35 @@ Partial Public Class Form1
                         count = 428852
                     End If
                     If posit > gt52 And posit < gt53 Then
-                        mbytes = 22774856
+                        mbytes = gt52
                         count = 433968
                     End If
                     If posit > gt53 And posit < gt54 Then
-                        mbytes = 23208824
+                        mbytes = gt53
                         count = 435556
                     End If
                     If posit > gt54 And posit < gt55 Then
-                        mbytes = 23644380
+                        mbytes = gt54
                         count = 451785
                     End If
                     If posit > gt55 And posit < gt56 Then
-                        mbytes = 24096166
+                        mbytes = gt55
                         count = 432028
                     End If
                     If posit > gt56 And posit < gt57 Then
-                        mbytes = 24528193
+                        mbytes = gt56
                         count = 432380
                     End If
                     If posit > gt57 And posit < gt58 Then
-                        mbytes = 24960574
+                        mbytes = gt57
                         count = 438908
                     End If
                     If posit > gt58 And posit < gt59 Then
-                        mbytes = 25399481
+                        mbytes = gt58
                         count = 429029
                     End If
                     If posit > gt59 And posit < gt60 Then
-                        mbytes = 25828510
+                        mbytes = gt59
                         count = 433792
                     End If
                     If posit > gt60 And posit < gt61 Then
@@ -826,71 +826,71 @@ Partial Public Class Form1
                         count = 460253
                     End If
                     If posit > gt61 And posit < gt62 Then
-                        mbytes = 26722555
+                        mbytes = gt61
                         count = 448081
                     End If
                     If posit > gt62 And posit < gt63 Then
-                        mbytes = 27170635
+                        mbytes = gt62
                         count = 430616
                     End If
                     If posit > gt63 And posit < gt64 Then
-                        mbytes = 27601252
+                        mbytes = gt63
                         count = 401561
                     End If
                     If posit > gt64 And posit < gt65 Then
-                        mbytes = 28002813
+                        mbytes = gt64
                         count = 448793
                     End If
                     If posit > gt65 And posit < gt66 Then
-                        mbytes = 28451606
+                        mbytes = gt65
                         count = 434085
                     End If
                     If posit > gt66 And posit < gt67 Then
-                        mbytes = 28878282
+                        mbytes = gt66
                         count = 441024
                     End If
                     If posit > gt67 And posit < gt68 Then
-                        mbytes = 29319307
+                        mbytes = gt67
                         count = 441024
                     End If
                     If posit > gt68 And posit < gt69 Then
-                        mbytes = 29760331
+                        mbytes = gt68
                         count = 423383
                     End If
                     If posit > gt69 And posit < gt70 Then
-                        mbytes = 30183715
+                        mbytes = gt69
                         count = 441024
                     End If
                     If posit > gt70 And posit < gt71 Then
-                        mbytes = 30624739
+                        mbytes = gt70
                         count = 441024
                     End If
                     If posit > gt71 And posit < gt72 Then
-                        mbytes = 31065763
+                        mbytes = gt71
                         count = 441024
                     End If
                     If posit > gt72 And posit < gt73 Then
-                        mbytes = 31506788
+                        mbytes = gt72
                         count = 441024
                     End If
                     If posit > gt73 And posit < gt74 Then
-                        mbytes = 31947812
+                        mbytes = gt73
                         count = 441024
                     End If
                     If posit > gt74 And posit < gt75 Then
-                        mbytes = 32388837
+                        mbytes = gt74
                         count = 423383
                     End If
                     If posit > gt75 And posit < gt76 Then
-                        mbytes = 32812220
+                        mbytes = gt75
                         count = 441024
                     End If
                     If posit > gt76 And posit < gt77 Then
-                        mbytes = 33253245
+                        mbytes = gt76
                         count = 441024
                     End If
                     If posit > gt77 And posit < gt78 Then
-                        mbytes = 33694269
+                        mbytes = gt77
                         count = 423383
                     End If
                     If posit > gt78 And posit < gt79 Then
@@ -898,7 +898,7 @@ Partial Public Class Form1
                         count = 440114
                     End If
                     If posit > gt79 And posit < gt80 Then
-                        mbytes = 34563059
+                        mbytes = gt79
                         count = 408770
                     End If
                     If posit > gt80 And posit < gt81 Then
@@ -906,7 +906,7 @@ Partial Public Class Form1
                         count = 458665
                     End If
                     If posit > gt81 And posit < gt82 Then
-                        mbytes = 35423085
+                        mbytes = gt81
                         count = 441024
                     End If
                     ' In this last bracket the target is the upper bound, 36322772, so distance is
