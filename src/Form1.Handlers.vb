@@ -1,6 +1,5 @@
 Imports Microsoft.DirectX.DirectSound
 Imports Microsoft.DirectX.AudioVideoPlayback
-Imports Sound_and_Direct_X.Songs
 Imports System.Runtime.InteropServices
 Imports System.Timers
 Imports System.Security.Cryptography

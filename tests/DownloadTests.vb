@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' Job 9: playing a downloaded song and scoring First Beat against its brackets.
+''' Playing a downloaded song and scoring First Beat against its brackets.
 ''' </summary>
 Public Class DownloadTests
 

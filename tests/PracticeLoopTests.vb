@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' Jobs 1 to 8: the practice loop on Form1, through the DirectSound stand-in.
+''' The practice loop on Form1, through the DirectSound stand-in.
 ''' </summary>
 Public Class PracticeLoopTests
 

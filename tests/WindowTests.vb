@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs 10 and 11 and the splash hand-off: the menus and the other windows of Form1.
+''' The menus and the other windows of Form1, and the splash hand-off.
 ''' </summary>
 Public Class WindowTests
 
