@@ -12,10 +12,6 @@ Module Driver
         Return target.GetType().GetField(name, Members).GetValue(target)
     End Function
 
-    Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
-        target.GetType().GetField(name, Members).SetValue(target, value)
-    End Sub
-
     ''' <summary>Raises an event through the control's protected On... method.</summary>
     Sub Raise(ByVal target As Object, ByVal onMethod As String, ByVal args As EventArgs)
         target.GetType().GetMethod(onMethod, Members).Invoke(target, New Object() {args})
